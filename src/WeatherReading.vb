@@ -23,6 +23,19 @@ Public Class WeatherReading
     Dim _temperature As Temperature = Nothing
 
     '---------------
+    ' Constructors
+    '---------------
+
+    Public Sub New(ByVal location As String, ByVal rainfall As Integer, _
+                   ByVal windSpeed As Integer, ByVal temperature As Double, _
+                   ByVal scale As TemperatureScale)
+        _location = location
+        _rainfall = rainfall
+        _windSpeed = windSpeed
+        _temperature = New Temperature(temperature, scale)
+    End Sub
+
+    '---------------
     ' Properties
     '---------------
 

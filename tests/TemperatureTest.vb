@@ -56,6 +56,12 @@ Imports NUnit.Framework
         Assert.AreEqual(671.4, r.Value, 0.5)
     End Sub
 
+    <Test()> Public Sub ConvertFromNoScale()
+        ' The default Temperature has scale 0, which matches none of the four.
+        Dim t As New Temperature()
+        Assert.Throws(Of ArgumentException)(Sub() t.ConvertTo(TemperatureScale.Celsius))
+    End Sub
+
     <Test()> Public Sub AddTemperature()
 
         Dim s As New Temperature(100, TemperatureScale.Fahrenheit)
