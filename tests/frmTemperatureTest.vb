@@ -10,16 +10,11 @@ Imports NUnit.Framework
             form.toCelsius.Checked = True
             form.btnConvert.PerformClick()
             Assert.AreEqual("100", form.txtToValue.Text)
-        End Using
-    End Sub
 
-    ' An empty, non-numeric or out-of-range value, or a missing scale, shows a message box instead of throwing.
-    <Test()> Public Sub ConvertClickReportsInvalidInput()
-        Using form As New frmTemperature()
-            form.Show()
+            ' An empty, non-numeric or out-of-range value, or a missing scale, shows a message box
+            ' instead of throwing.
+            form.txtToValue.Text = ""
             form.txtFromValue.Text = ""
-            form.fromFahrenheit.Checked = True
-            form.toCelsius.Checked = True
             Assert.AreEqual(form.Text, ClickConvertAndCloseMessage(form))
             form.txtFromValue.Text = "1e999"
             Assert.AreEqual(form.Text, ClickConvertAndCloseMessage(form))
