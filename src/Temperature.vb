@@ -37,7 +37,7 @@ Public Structure Temperature
                                         ByVal value As Integer) As Temperature
         ' The integer is taken in the left operand's own units with no conversion: 10 °C + 5 gives
         ' 15 °C.
-        Dim sum As New Temperature(a.Value + CDbl(value), a.Scale)
+        Dim sum As New Temperature(a.Value + value, a.Scale)
         Return sum
     End Operator
 
@@ -50,7 +50,7 @@ Public Structure Temperature
 
     Public Overloads Shared Operator -(ByVal a As Temperature, _
                                         ByVal value As Integer) As Temperature
-        Dim diff As New Temperature(a.Value - CDbl(value), a.Scale)
+        Dim diff As New Temperature(a.Value - value, a.Scale)
         Return diff
     End Operator
 
