@@ -72,7 +72,7 @@ Imports NUnit.Framework
         Dim sk As Temperature = (s + k)
         ' There is no tolerance here, so 10 °C must convert back to exactly 50 °F to give 150.
         Assert.AreEqual(150, sk.Value)
-        Assert.AreEqual(CType(s.Scale, Int32), CType(sk.Scale, Int32))
+        Assert.AreEqual(s.Scale, sk.Scale)
     End Sub
 
     <Test()> Public Sub SubtractTemperature()
@@ -81,7 +81,7 @@ Imports NUnit.Framework
 
         Dim sk As Temperature = s - k
         Assert.AreEqual(50, sk.Value)
-        Assert.AreEqual(CType(s.Scale, Int32), CType(sk.Scale, Int32))
+        Assert.AreEqual(s.Scale, sk.Scale)
     End Sub
 
     <Test()> Public Sub AddValue()
